@@ -144,10 +144,10 @@ Public Class FrmAbacoMoody
 
         With C_CoeffAttrito
             'Assegna i valori iniziali:
-            Call .set_Scabrezza_Assoluta(False, CmbTipoCondotta.SelectedValue)
+            .Scabrezza_Assoluta(False) = CmbTipoCondotta.SelectedValue
             ' SelectedItem is a DataRowView from the filtered view. Reading its column requires a
             ' selected row, so an empty filtered list throws here.
-            Call .set_Viscosita_Cinematica(False, CmbFluido.SelectedItem.Item("ViscositaCinematica"))
+            .Viscosita_Cinematica(False) = CmbFluido.SelectedItem.Item("ViscositaCinematica")
         End With
 
         Call Ricalcola()
@@ -166,8 +166,8 @@ Public Class FrmAbacoMoody
 
         With C_CoeffAttrito
             'Assegna i valori iniziali:
-            Call .set_Scabrezza_Assoluta(False, CmbTipoCondotta.SelectedValue)
-            Call .set_Viscosita_Cinematica(False, CmbFluido.SelectedItem.Item("ViscositaCinematica"))
+            .Scabrezza_Assoluta(False) = CmbTipoCondotta.SelectedValue
+            .Viscosita_Cinematica(False) = CmbFluido.SelectedItem.Item("ViscositaCinematica")
         End With
 
         Call Ricalcola()
@@ -244,14 +244,14 @@ Public Class FrmAbacoMoody
                 TxtScabrezzaAssoluta.Visible = CkScabrezzaAssoluta.Checked
                 CmbTipoCondotta.Enabled = Not TxtScabrezzaAssoluta.Visible
                 If CmbTipoCondotta.Enabled Then
-                    Call C_CoeffAttrito.set_Scabrezza_Assoluta(False, CmbTipoCondotta.SelectedValue)
+                    C_CoeffAttrito.Scabrezza_Assoluta(False) = CmbTipoCondotta.SelectedValue
                 Else
                     ' If storing the typed text throws, NaN is stored instead, and Ricalcola then
                     ' leaves the matching label empty.
                     Try
-                        Call C_CoeffAttrito.set_Scabrezza_Assoluta(False, TxtScabrezzaAssoluta.Text)
+                        C_CoeffAttrito.Scabrezza_Assoluta(False) = TxtScabrezzaAssoluta.Text
                     Catch ex As Exception
-                        Call C_CoeffAttrito.set_Scabrezza_Assoluta(False, Double.NaN)
+                        C_CoeffAttrito.Scabrezza_Assoluta(False) = Double.NaN
                     End Try
                 End If
 
@@ -260,12 +260,12 @@ Public Class FrmAbacoMoody
                 CmbTipoFluido.Enabled = Not TxtViscositaCinematica.Visible
                 CmbFluido.Enabled = CmbTipoFluido.Enabled
                 If CmbFluido.Enabled Then
-                    Call C_CoeffAttrito.set_Viscosita_Cinematica(False, CmbFluido.SelectedItem.Item("ViscositaCinematica"))
+                    C_CoeffAttrito.Viscosita_Cinematica(False) = CmbFluido.SelectedItem.Item("ViscositaCinematica")
                 Else
                     Try
-                        Call C_CoeffAttrito.set_Viscosita_Cinematica(False, TxtViscositaCinematica.Text)
+                        C_CoeffAttrito.Viscosita_Cinematica(False) = TxtViscositaCinematica.Text
                     Catch ex As Exception
-                        Call C_CoeffAttrito.set_Viscosita_Cinematica(False, Double.NaN)
+                        C_CoeffAttrito.Viscosita_Cinematica(False) = Double.NaN
                     End Try
                 End If
         End Select
@@ -873,7 +873,7 @@ Public Class FrmAbacoMoody
     ''' Between 3450 and 3500 neither branch runs and the start value 0.1 is returned. RE and SR are
     ''' ByRef but only read.
     ''' </summary>
-    Friend Function CalcolaCoefficienteAttrito(ByRef RE As Double, ByRef SR As Single) As Single
+    Friend Shared Function CalcolaCoefficienteAttrito(ByRef RE As Double, ByRef SR As Single) As Single
         'La funzione restituisce iterativamente il coeffciente di attrito 
 
         'Restituisce a 0.1 l'inizio dell'iterazione per calcolare il coefficiente di attrito
