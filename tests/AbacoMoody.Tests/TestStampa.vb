@@ -11,11 +11,13 @@ Public Class TestStampa
         'Pixel per centesimo di pollice
         Dim Scala As Single = Pagina.Width / Anteprima.GetPreviewPageInfo()(0).PhysicalSize.Width
         Grafico = Pagina.GetPixel(CInt(150 * Scala), CInt(700 * Scala))
+        Dim Scuri As Integer
         For X = 0 To Pagina.Width - 1
             For Y = CInt(60 * Scala) To CInt(100 * Scala)
-                If Pagina.GetPixel(X, Y).GetBrightness < 0.5 Then InchiostroValori += 1
+                If Pagina.GetPixel(X, Y).GetBrightness < 0.5 Then Scuri += 1
             Next
         Next
+        Return Scuri
     End Function
 
     <Fact>
