@@ -3,38 +3,36 @@
 ''' </summary>
 Public Class TestAvvio
 
-    Private Function Avvia() As Process
+    ''' <summary>
+    ''' Avvia il programma, esegue i passi dell'utente e verifica che il programma sia terminato.
+    ''' </summary>
+    Private Sub AvviaETermina(ByVal Passi As Action)
         Dim Programma As String = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "AbacoMoody.exe")
-        Return Process.Start(New ProcessStartInfo("mono", """" & Programma & """") With {.UseShellExecute = False})
-    End Function
-
-    <Fact>
-    Public Sub AvvioMostraAvvisoEVersioneAvantiApreAbacoChiudeTermina()
-        Using Programma As Process = Avvia()
+        Using Processo As Process = Process.Start(New ProcessStartInfo("mono", """" & Programma & """") With {.UseShellExecute = False})
             Try
-                Assert.True(Trova("^Il presente programma"))
-                Assert.True(Trova("^Versione  n\. [0-9]+\. [0-9]+$"))
-                Assert.True(Premi("&Avanti"))
-                Assert.True(Trova("^Abaco Moody$"))
-                Assert.True(Trova("^Ottone$"))
-                Assert.True(Premi("&Chiude"))
-                Assert.True(Programma.WaitForExit(15000))
+                Passi()
+                Assert.True(Processo.WaitForExit(15000))
             Finally
-                If Not Programma.HasExited Then Programma.Kill()
+                If Not Processo.HasExited Then Processo.Kill()
             End Try
         End Using
     End Sub
 
     <Fact>
+    Public Sub AvvioMostraAvvisoEVersioneAvantiApreAbacoChiudeTermina()
+        AvviaETermina(Sub()
+                          Assert.True(Trova("^Il presente programma"))
+                          Assert.True(Trova("^Versione  n\. [0-9]+\. [0-9]+$"))
+                          Assert.True(Premi("&Avanti"))
+                          Assert.True(Trova("^Abaco Moody$"))
+                          Assert.True(Trova("^Ottone$"))
+                          Assert.True(Premi("&Chiude"))
+                      End Sub)
+    End Sub
+
+    <Fact>
     Public Sub EsciTermina()
-        Using Programma As Process = Avvia()
-            Try
-                Assert.True(Premi("&Esci"))
-                Assert.True(Programma.WaitForExit(15000))
-            Finally
-                If Not Programma.HasExited Then Programma.Kill()
-            End Try
-        End Using
+        AvviaETermina(Sub() Assert.True(Premi("&Esci")))
     End Sub
 
 End Class
