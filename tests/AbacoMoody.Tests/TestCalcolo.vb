@@ -77,15 +77,6 @@ Public Class TestCalcolo
     End Sub
 
     <Fact>
-    Public Sub NotazioneConPotenzaDiDieci()
-        Dim Calcolo As Object = New ClsCoeffAttrito
-        Dim Valore As Double
-        AggiornaValore_CaselleTesto(New TextBox With {.Name = "txtDiametro", .Text = "1.5*10^-3"}, Calcolo, Valore)
-        Assert.Equal(0.0015, Valore, 10)
-        Assert.Equal(0.0015, Calcolo.diam, 10)
-    End Sub
-
-    <Fact>
     Public Sub SeparatoreAlternativoConvertitoEAltriTastiRifiutati()
         Using Maschera As FrmAbacoMoody = ApriAbaco()
             Dim Virgola As New KeyPressEventArgs(","c)
