@@ -227,6 +227,8 @@ Public Class FrmAbacoMoody
         ' CmbFluido is bound to this DefaultView, so changing the filter changes the list of
         ' fluids it offers.
         dsFluidi.Fluido.DefaultView.RowFilter = "CodiceTipoFluido like '" & Codice & "'"
+        'Sceglie il primo fluido della nuova lista (la lista è vuota mentre la maschera collega le combo)
+        If CmbFluido.Items.Count > 0 Then CmbFluido.SelectedIndex = 0
     End Sub
 
     Private Sub CkValore_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CkScabrezzaAssoluta.CheckedChanged, CkViscositaCinematica.CheckedChanged

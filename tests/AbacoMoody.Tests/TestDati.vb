@@ -13,6 +13,8 @@ Public Class TestDati
             Assert.Equal(10, Fluidi.Count)
             Assert.All(Fluidi, Sub(Nome) Assert.StartsWith("Acqua ", Nome))
             Assert.Equal(0.000001007, CDbl(Maschera.CmbFluido.Items(3)("ViscositaCinematica")), 9)
+            'Dopo il cambio di tipo è scelto il primo fluido della lista
+            Assert.Equal("Acqua 5°C", CStr(Maschera.CmbFluido.SelectedItem("Nome")))
         End Using
     End Sub
 
