@@ -225,7 +225,7 @@ Module VbGestioneArchivi
         Fluido = {"Trementina 20°C", "Olio di lino 30°C", "Alcool etilico 20°C", "Benzene 20°C", "Glicerina 20°C",
                   "Olio di Ricino 20 °C", "Olio da taglio leggero 16.5 °C"}
         Temperatura = {20, 30, 20, 20, 20, 20, 16} '°C
-        M2s = {1.73F, 35.9F, 1.54F, 0.754F, 662.0F, 1030.0F, 137.0F} 'm2/s x10^(-4)
+        M2s = {1.73F, 35.9F, 1.54F, 0.754F, 662.0F, 1030.0F, 137.0F} 'm2/s x10^(-6)
         Kg3 = {862.0F, 925.0F, 789.0F, 879.0F, 1262.0F, 960.0F, 907.0F} 'Kg/m3
         For i As Integer = 0 To Fluido.Count - 1
             Dim r As DataRow = dsFluidi.Fluido.NewRow
@@ -233,7 +233,7 @@ Module VbGestioneArchivi
             r("Nome") = Fluido(i)
             r("Temperatura") = Temperatura(i)
             r("Massavolumica") = Kg3(i)
-            r("ViscositaCinematica") = M2s(i)
+            r("ViscositaCinematica") = M2s(i) * (10 ^ -6)
             dsFluidi.Fluido.Rows.Add(r)
         Next
 

@@ -6,6 +6,8 @@ Public Class TestDati
             Assert.Equal(11, dsFluidi.TipoFluido.Rows.Count)
             Assert.Equal(14, dsFluidi.MaterialiTubazioni.Rows.Count)
             Assert.Equal(0.024, CDbl(dsFluidi.MaterialiTubazioni.Select("Nome = 'Ghisa non protetta'")(0)("Scabrezza")), 6)
+            'Anche gli altri liquidi hanno la viscosità cinematica in m2/s
+            Assert.Equal(0.00000154, CDbl(dsFluidi.Fluido.Select("Nome = 'Alcool etilico 20°C'")(0)("ViscositaCinematica")), 9)
 
             Maschera.CmbTipoFluido.Text = "Acqua"
             Application.DoEvents()
