@@ -369,6 +369,7 @@ Public Class FrmAbacoMoody
             .DefaultPageSettings.PrinterSettings.ToPage = 1000
         End With
         'Procedura che vicola la stampa (Mostra a sx) a quella sulle schede
+        RemoveHandler StampaDocumento.PrintPage, AddressOf StampaImmagineCor_StampaPagina
         AddHandler StampaDocumento.PrintPage, AddressOf StampaImmagineCor_StampaPagina
         Try
             clsPrntPrev.Document = StampaDocumento
@@ -618,6 +619,7 @@ Public Class FrmAbacoMoody
                                                New Point(Xcor(0), Ycor(CA))}
                     Dim NmypenVelidxDx As New Pen(Color.Black, 2)
                     .DrawLines(NmypenVelidxDx, velidxDx)
+                    NmypenVelidxDx.Dispose()
                 End If
             Catch ex As Exception
 
@@ -693,6 +695,8 @@ Public Class FrmAbacoMoody
                 VelObiettivoPlane1(1).X = Xcor(PuntiAsseX.Max)
                 VelObiettivoPlane1(1).Y = YGMax + 10
                 .DrawLines(PennaTratti, VelObiettivoPlane1)
+                PennaTratti.Dispose()
+                mypen2.Dispose()
             Catch ex As Exception
 
             End Try
@@ -828,6 +832,13 @@ Public Class FrmAbacoMoody
             .DrawString("Tubo Liscio", FontIt, Brushes.Black, rectangle, stringFormat)
             MyPen.Dispose()
             PenaLinea.Dispose()
+            PenaNera.Dispose()
+            Font.Dispose()
+            FontIt.Dispose()
+            FontPicc.Dispose()
+            Usegno.Dispose()
+            Uregion.Dispose()
+            stringFormat.Dispose()
         End With 'end del disegno
 
     End Sub
@@ -1038,12 +1049,13 @@ Public Class FrmAbacoMoody
             'definisce il rettangolo dell'immagine
             Dim rettangolo As New Rectangle(StrapH, StrapW, NuovaH, NuovaW)
             e.Graphics.DrawImage(ImgUscita, rettangolo)
+            ImgUscita.Dispose()
             StampaValori(e)
 
             StampaNotaBene(e)
 
         Catch ex As Exception
-
+            Call MostraErrore(ex, "Stampa Abaco")
         End Try
 
 

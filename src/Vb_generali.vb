@@ -68,7 +68,7 @@ Module Vb_generali
             PuntoIN.Y = PosiY
         End Function
         Friend Function Dimensioni() As Size
-            If AltezzaF = 0 Then
+            If Altezza = 0 Then
                 Dimensioni.Height = AltezzaRiga()
             Else
                 Dimensioni.Height = Altezza
@@ -139,7 +139,7 @@ Module Vb_generali
 
         Catch ex As FormatException
             MessaggioErrore = "Il dato inseriro è errato, Valori non aggiornati"
-            AssegnaValoreErratoCasellaTesto(sender.text, ClasseCorrente)
+            AssegnaValoreErratoCasellaTesto(sender, ClasseCorrente)
             ' The error is shown only for entries longer than two characters, so a value still
             ' being typed does not raise a dialog.
             If sender.text.Length > 2 Then VbPartenzaMoody.MostraErrore(ex, "Inserimento Dati")
@@ -196,10 +196,10 @@ Module Vb_generali
                 e.Graphics.DrawLine(TeSt.PennaRettangolo, PuntoInizio1, PuntoFine1)
                 Return True
             End If
-            ' The outline is drawn first, then the fill, and the text goes last so it stays on
+            ' The fill is drawn first, then the outline, and the text goes last so it stays on
             ' top.
-            If TeSt.DisegnaRettangolo Then e.Graphics.DrawRectangle(TeSt.PennaRettangolo, RettangoIn)
             If TeSt.ColoraRettangolo Then e.Graphics.FillRectangle(TeSt.ColoreRettangolo, RettangoIn)
+            If TeSt.DisegnaRettangolo Then e.Graphics.DrawRectangle(TeSt.PennaRettangolo, RettangoIn)
             If TeSt.Testo <> "" Then e.Graphics.DrawString(TeSt.Testo, TeSt.Font, TeSt.Coloretesto, RettangoOut, FormatoStringa)
             Return True
         Catch ex As Exception
@@ -209,7 +209,7 @@ Module Vb_generali
     End Function
 
     Friend Function TrasformainCentPollici(ByRef Numero As Single) As Integer
-        ' The result is rounded down. For example, 25.4 gives 99.97, which becomes 99.
-        TrasformainCentPollici = Math.Floor(Numero * 3.936)
+        ' The result is rounded to the nearest hundredth. For example, 25.4 gives 100.
+        TrasformainCentPollici = Math.Round(Numero / 0.254)
     End Function
 End Module
