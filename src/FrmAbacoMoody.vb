@@ -293,12 +293,6 @@ Public Class FrmAbacoMoody
 
         Call Ricalcola()
 
-        Dim Diam As Single
-        Dim ScabRelativa As Single
-
-        Diam = C_CoeffAttrito.coeff_attrito
-        ScabRelativa = C_CoeffAttrito.RE
-
         GraficoMoody.Refresh()
 
     End Sub
@@ -356,8 +350,6 @@ Public Class FrmAbacoMoody
 #Region "Stampa della form"
     Private Sub CmdStampa_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdStampa.Click
         Dim clsPrntPrev As New ClsPrintPreviewDialogSelectPrinter
-        Dim PPW As New PrintPreviewDialog
-        Dim VisFont As New Font("Microsoft Sans Serif", 15)
 
         StampaDocumento.DefaultPageSettings.Landscape = True
         With StampaDocumento
@@ -381,11 +373,9 @@ Public Class FrmAbacoMoody
 
     Private Sub StampaDocumento_StampaPagina(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs)
         Try
-            Dim stampagrafico As Graphics
-            stampagrafico = e.Graphics
             'Chiama una seconda routine che stamapa il corpo 
-            Call DisegnaAbaco(stampagrafico)
-            stampagrafico.Dispose()
+            Call DisegnaAbaco(e.Graphics)
+            e.Graphics.Dispose()
         Catch ex As Exception
             Call MostraErrore(ex, "Stampa Abaco")
         End Try
@@ -403,7 +393,6 @@ Public Class FrmAbacoMoody
 
         Dim Font As New Font("Arial", 9)
         Dim FontIt As New Font("Arial", 10, FontStyle.Italic)
-        Dim FontPicc As New Font("Arial", 5)
 
         'istanzia una penna blu e le penne per il reticolo:
         Dim MyPen As New Pen(Color.Blue, 2)
@@ -835,7 +824,6 @@ Public Class FrmAbacoMoody
             PenaNera.Dispose()
             Font.Dispose()
             FontIt.Dispose()
-            FontPicc.Dispose()
             Usegno.Dispose()
             Uregion.Dispose()
             stringFormat.Dispose()
@@ -920,29 +908,26 @@ Public Class FrmAbacoMoody
         Dim ft1 As Single = 1 / Math.Sqrt(FT)
         Dim a As Single = 2.51 * ft1
         Dim b As Single = SR / 3.715
-        Dim Num As Double = a / (10 ^ (-ft1 / 2) - b)
-        TrovaRE = Num
+        TrovaRE = a / (10 ^ (-ft1 / 2) - b)
 
     End Function
 
     'Procedure per il calcolo delle coordinate 
 
     Friend Function Xcor(ByVal ValoreCorrente As Single) As Integer
-        Dim XVALMin As Single = ValXmin
-        Dim XVALMax As Single = ValXMax
         Dim ds As Single = ValoreCorrente
         Dim xppmin As Integer = XGMax - XGMin
         'Controlla i casi limite 
-        If ds > XVALMax Then
-            ds = XVALMax
-        ElseIf ds < XVALMin Then
-            ds = XVALMin
-        ElseIf ds = XVALMin Then
+        If ds > ValXMax Then
+            ds = ValXMax
+        ElseIf ds < ValXmin Then
+            ds = ValXmin
+        ElseIf ds = ValXmin Then
             Return 0
         End If
         'Calcola la posizione del punto 
         Try
-            Return XGMin + xppmin * (Math.Log10(ds) - Math.Log10(XVALMin)) / (Math.Log10(XVALMax) - Math.Log10(XVALMin))
+            Return XGMin + xppmin * (Math.Log10(ds) - Math.Log10(ValXmin)) / (Math.Log10(ValXMax) - Math.Log10(ValXmin))
         Catch ex As Exception
             MostraErrore(ex, "")
             Xcor = 0
@@ -957,23 +942,17 @@ Public Class FrmAbacoMoody
     ''' </summary>
     Friend Function Ycor(ByVal ValoreCorrente As Single) As Integer
         'Calcola l'ordinata corrispondete al punto
-        ' Variabili messe in memoria 
-        Dim YVALmin As Single
-        YVALmin = ValYmin
-        Dim YVALMax As Single
-        YVALMax = ValYmax
         Dim ds As Single = ValoreCorrente
-        Dim Yppmin As Integer
-        Yppmin = YGMax - YGMin
+        Dim Yppmin As Integer = YGMax - YGMin
         'Controlla i casi limite 
-        If ds > YVALMax Then
-            ds = YVALMax
-        ElseIf ds < YVALmin Then
-            ds = YVALmin
+        If ds > ValYmax Then
+            ds = ValYmax
+        ElseIf ds < ValYmin Then
+            ds = ValYmin
         End If
         'Calcola la posizione del punto 
         Try
-            Return YGMin + Yppmin * (Math.Log10(ds) - Math.Log10(YVALmin)) / (Math.Log10(YVALMax) - Math.Log10(YVALmin))
+            Return YGMin + Yppmin * (Math.Log10(ds) - Math.Log10(ValYmin)) / (Math.Log10(ValYmax) - Math.Log10(ValYmin))
         Catch ex As Exception
             MostraErrore(ex, "")
             Ycor = 0
@@ -987,22 +966,10 @@ Public Class FrmAbacoMoody
     ''' </summary>
     Private Function REdaXCalc(ByVal XCorrente As Integer) As Single
 
-        Dim XVALMin As Single
-        XVALMin = ValXmin
-        Dim XVALMax As Single
-        XVALMax = ValXMax
-        Dim ds As Single
-        ds = XCorrente
-        Dim xppmin As Integer
-        xppmin = XGMax - XGMin
-        If ds > XVALMax Then
-            ds = XVALMax
-        ElseIf ds < XVALMin Then
-            ds = XVALMin
-        End If
+        Dim xppmin As Integer = XGMax - XGMin
         'Calcola la posizione del punto
         Try
-            REdaXCalc = 10 ^ ((XCorrente - XGMin) * (Math.Log10(XVALMax) - Math.Log10(XVALMin)) / xppmin + Math.Log10(XVALMin))
+            REdaXCalc = 10 ^ ((XCorrente - XGMin) * (Math.Log10(ValXMax) - Math.Log10(ValXmin)) / xppmin + Math.Log10(ValXmin))
             Exit Function
         Catch ex As Exception
             Call MostraErrore(ex, "")
@@ -1029,10 +996,6 @@ Public Class FrmAbacoMoody
 
             'Scala l'immagine fino ad arrivare all'90% del formato carta.
             '3/4 della superfice della pagine 
-            Static NumStrappi As Integer = 1
-            Static NumStampe As Integer = 0
-            ' Conta il numero delle stampe eseguite.
-            NumStampe += 1
 
             ' DrawToBitmap runs the control's own painting, so the bitmap includes the chart and
             ' the current marker.
