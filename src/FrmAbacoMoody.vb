@@ -713,21 +713,21 @@ Public Class FrmAbacoMoody
                 ' with an exponent equal to the number of zeros. Values starting with 2, 4, 6 or 8
                 ' show that digit alone, and 3, 5, 7 or 9 show nothing.
                 Dim est As String = Stringa.Substring(0, 1)
-                If est = CStr(1) Then
+                If est = "1" Then
                     .DrawString("10", Font, Brushes.Black, Xpo, Ypo, stringFormat)
                     ' Split("100000","0") gives 6 parts, so UBound is 5 and the label reads 10
                     ' with exponent 5, drawn 15 px right and 5 px higher.
                     Stringa = UBound(Split(Stringa, "0")).ToString.Trim  'calcola e riporta l'esponente 
                     Xpo += 15
                     Ypo = Ypo - 5
-                ElseIf est = CStr(2) OrElse est = CStr(4) OrElse _
-                       est = CStr(6) OrElse est = CStr(8) Then
+                ElseIf est = "2" OrElse est = "4" OrElse _
+                       est = "6" OrElse est = "8" Then
                     Stringa = Stringa.Substring(0, 1)
                     Xpo = Xcor(VarX)
 
                     'altrimenti non scrive nulla 3 5 7 9
-                ElseIf (est = CStr(3) OrElse est = CStr(5)) OrElse _
-                    (est = CStr(7) OrElse est = CStr(9)) Then
+                ElseIf (est = "3" OrElse est = "5") OrElse _
+                    (est = "7" OrElse est = "9") Then
 
 
                     Stringa = ""
@@ -757,7 +757,7 @@ Public Class FrmAbacoMoody
                 Dim sc As Single = CalcolaCoefficienteAttrito(max, S)
                 ' Each roughness is labeled on the right edge at the λ its curve has at Re 1E8,
                 ' but only when that λ is above the bottom of the chart.
-                If sc > 0.01 Then
+                If sc > PuntiAsseY.Min Then
                     Dim xPo As Single = XGMax + 5
                     Dim Ypo As Integer = 0 - Ycor(sc) - 8
                     Dim Stringa As String
