@@ -396,26 +396,26 @@ Public Class FrmAbacoMoody
 
         'istanzia una penna blu e le penne per il reticolo:
         Dim MyPen As New Pen(Color.Blue, 2)
-        Dim PenaLinea As New Pen(Color.Red, 1)
-        PenaLinea.Width = 0.2
-        Dim PenaNera As New Pen(Color.Black, 1)
-        PenaNera.Width = 0.2
+        Dim PennaLinea As New Pen(Color.Red, 1)
+        PennaLinea.Width = 0.2
+        Dim PennaNera As New Pen(Color.Black, 1)
+        PennaNera.Width = 0.2
         'prendo le dimensioni della form e disegno il rettangolo esterno
         Dim h As Integer
         Dim w As Integer
-        Dim DistSXH As Integer
         Dim DistSXW As Integer
+        Dim DistSXH As Integer
         Dim XG As Integer 'punti
         Dim YG As Integer 'punti
         h = Me.GraficoMoody.Height
         w = Me.GraficoMoody.Width
-        DistSXH = 200
-        DistSXW = 140          ' definisce lo spazio lasciato in basso 
+        DistSXW = 200
+        DistSXH = 140          ' definisce lo spazio lasciato in basso 
         ' The plot keeps 200 px of the picture box width and 140 px of its height for labels. With
         ' the 80 px origin offset, this leaves 120 px on the right for the roughness values and 60
         ' px on top for the zone captions.
-        YG = h - DistSXW
-        XG = w - DistSXH
+        YG = h - DistSXH
+        XG = w - DistSXW
 
         '###### Calcola i valori massimi e minimi dell'asseX e Y
 
@@ -453,10 +453,10 @@ Public Class FrmAbacoMoody
             P(4) = New Point(Xcor(3000), Ycor(0.04))
             P(5) = New Point(Xcor(2000), Ycor(0.035))
             P(6) = New Point(Xcor(2000), Ycor(0.03))
-            Dim Usegno As New GraphicsPath()
-            Usegno.AddPolygon(P)
-            Dim Uregion As New Region(Usegno)
-            .FillRegion(Brushes.LightGray, Uregion)
+            Dim ZonaCritica As New GraphicsPath()
+            ZonaCritica.AddPolygon(P)
+            Dim RegioneCritica As New Region(ZonaCritica)
+            .FillRegion(Brushes.LightGray, RegioneCritica)
             ' '####### Disegna il bordo del rettangolo 
             Dim PuntoIni As New Point(0, 0)
             Dim PuntoFin As New Point(XGMax, YGMax)
@@ -476,7 +476,7 @@ Public Class FrmAbacoMoody
 
 
                 Dim CoOrdinate() As Point = {New Point(x1, Y1), New Point(x2, Y2)}
-                .DrawLine(PenaLinea, CoOrdinate(0), CoOrdinate(1))
+                .DrawLine(PennaLinea, CoOrdinate(0), CoOrdinate(1))
             Next
 
             'disegna le linee verticali di riferimento
@@ -490,7 +490,7 @@ Public Class FrmAbacoMoody
 
 
                 Dim CoOrdinate() As Point = {New Point(x1, Y1), New Point(x2, Y2)}
-                .DrawLine(PenaLinea, CoOrdinate(0), CoOrdinate(1))
+                .DrawLine(PennaLinea, CoOrdinate(0), CoOrdinate(1))
             Next
 
             Dim xInt As Single = 0
@@ -603,12 +603,12 @@ Public Class FrmAbacoMoody
                 If EtiNUmeroReynolds.Text <> "" And EtiCoeffAttrito.Text <> "" Then
                     Dim NRE As Single = EtiNUmeroReynolds.Text
                     Dim CA As Single = EtiCoeffAttrito.Text
-                    Dim velidxDx() As Point = {New Point(Xcor(NRE), Ycor(0)), _
-                                               New Point(Xcor(NRE), Ycor(CA)), _
-                                               New Point(Xcor(0), Ycor(CA))}
-                    Dim NmypenVelidxDx As New Pen(Color.Black, 2)
-                    .DrawLines(NmypenVelidxDx, velidxDx)
-                    NmypenVelidxDx.Dispose()
+                    Dim PercorsoPunto() As Point = {New Point(Xcor(NRE), Ycor(0)), _
+                                                    New Point(Xcor(NRE), Ycor(CA)), _
+                                                    New Point(Xcor(0), Ycor(CA))}
+                    Dim PennaPunto As New Pen(Color.Black, 2)
+                    .DrawLines(PennaPunto, PercorsoPunto)
+                    PennaPunto.Dispose()
                 End If
             Catch ex As Exception
 
@@ -627,9 +627,9 @@ Public Class FrmAbacoMoody
                 'Calcola il nuovo punto asterisco
                 If CalcolaReynoldsAsterisco(SR, NRE, ft) Then
                     Dim PuntoSucc As New Point(Xcor(NRE), Ycor(ft))
-                    Dim vel() As Point = {NuovoPnt, _
-                                          PuntoSucc}
-                    .DrawLines(PenaNera, vel)
+                    Dim Segmento() As Point = {NuovoPnt, _
+                                               PuntoSucc}
+                    .DrawLines(PennaNera, Segmento)
                     NuovoPnt = PuntoSucc
                 End If
             Next
@@ -641,49 +641,49 @@ Public Class FrmAbacoMoody
 
                 mypen2.EndCap = Drawing2D.LineCap.DiamondAnchor
                 'Prima riga 
-                Dim VelObiettivoPlane1() As Point = {New Point(Xcor(2000), YGMax), _
-                                                     New Point(Xcor(2000), YGMax + 30)}
-                .DrawLines(PennaTratti, VelObiettivoPlane1)
+                Dim Tratto1() As Point = {New Point(Xcor(2000), YGMax), _
+                                          New Point(Xcor(2000), YGMax + 30)}
+                .DrawLines(PennaTratti, Tratto1)
                 'Disegna la linea di stima dell'estensione 
-                VelObiettivoPlane1(0).X = Xcor(0)
-                VelObiettivoPlane1(0).Y = YGMax + 10
+                Tratto1(0).X = Xcor(0)
+                Tratto1(0).Y = YGMax + 10
 
-                VelObiettivoPlane1(1).X = Xcor(2000)
-                VelObiettivoPlane1(1).Y = YGMax + 10
-                .DrawLines(mypen2, VelObiettivoPlane1)
+                Tratto1(1).X = Xcor(2000)
+                Tratto1(1).Y = YGMax + 10
+                .DrawLines(mypen2, Tratto1)
 
                 'Seconda riga 
-                Dim VelObiettivoPlane2() As Point = {New Point(Xcor(4000), YGMax), _
-                                                     New Point(Xcor(4000), YGMax + 30)}
-                .DrawLines(PennaTratti, VelObiettivoPlane2)
+                Dim Tratto2() As Point = {New Point(Xcor(4000), YGMax), _
+                                          New Point(Xcor(4000), YGMax + 30)}
+                .DrawLines(PennaTratti, Tratto2)
                 'Disegna la linea di stima dell'estensione 
-                VelObiettivoPlane1(0).X = Xcor(2000)
-                VelObiettivoPlane1(0).Y = YGMax + 10
+                Tratto1(0).X = Xcor(2000)
+                Tratto1(0).Y = YGMax + 10
 
-                VelObiettivoPlane1(1).X = Xcor(4000)
-                VelObiettivoPlane1(1).Y = YGMax + 10
-                .DrawLines(mypen2, VelObiettivoPlane1)
+                Tratto1(1).X = Xcor(4000)
+                Tratto1(1).Y = YGMax + 10
+                .DrawLines(mypen2, Tratto1)
 
 
                 'Linea di delimitazione destra del grafico 
-                Dim VelObiettivoPlane3() As Point = {New Point(Xcor(15000), YGMax), _
-                                                     New Point(Xcor(15000), YGMax + 30)}
-                .DrawLines(PennaTratti, VelObiettivoPlane3)
+                Dim Tratto3() As Point = {New Point(Xcor(15000), YGMax), _
+                                          New Point(Xcor(15000), YGMax + 30)}
+                .DrawLines(PennaTratti, Tratto3)
                 'Disegna la linea di stima dell'estensione 
-                VelObiettivoPlane1(0).X = Xcor(4000)
-                VelObiettivoPlane1(0).Y = YGMax + 10
+                Tratto1(0).X = Xcor(4000)
+                Tratto1(0).Y = YGMax + 10
 
-                VelObiettivoPlane1(1).X = Xcor(15000)
-                VelObiettivoPlane1(1).Y = YGMax + 10
-                .DrawLines(mypen2, VelObiettivoPlane1)
+                Tratto1(1).X = Xcor(15000)
+                Tratto1(1).Y = YGMax + 10
+                .DrawLines(mypen2, Tratto1)
 
                 'Disegna la linea di stima dell'estensione 
-                VelObiettivoPlane1(0).X = Xcor(15000)
-                VelObiettivoPlane1(0).Y = YGMax + 10
+                Tratto1(0).X = Xcor(15000)
+                Tratto1(0).Y = YGMax + 10
 
-                VelObiettivoPlane1(1).X = Xcor(PuntiAsseX.Max)
-                VelObiettivoPlane1(1).Y = YGMax + 10
-                .DrawLines(PennaTratti, VelObiettivoPlane1)
+                Tratto1(1).X = Xcor(PuntiAsseX.Max)
+                Tratto1(1).Y = YGMax + 10
+                .DrawLines(PennaTratti, Tratto1)
                 PennaTratti.Dispose()
                 mypen2.Dispose()
             Catch ex As Exception
@@ -740,15 +740,14 @@ Public Class FrmAbacoMoody
 
             '#### Scrive l'unità dell'asse Y###
             For Each VarY As Single In PuntiAsseY   'loop che aggiunge lo 0 negli asse dell'ordinata
-                ' Despite the names, xPo is the vertical position (8 px above the grid line) and
-                ' Ypo the horizontal one, 32 px left of the axis.
-                Dim xPo As Single = 0 - Ycor(VarY) - 8
-                Dim Ypo As Integer = (0 - SpostamentoXg) / 2.5
+                ' The label sits 8 px above the grid line and 32 px left of the axis.
+                Dim Ypo As Single = 0 - Ycor(VarY) - 8
+                Dim xPo As Integer = (0 - SpostamentoXg) / 2.5
                 Dim Stringa As String = VarY.ToString
                 ' Only four-character texts are drawn, so 0.01 to 0.08 are labeled while 0.015 and
                 ' 0.025 are not.
                 If Stringa.Length = 4 Then
-                    .DrawString(Stringa, Font, Brushes.Black, Ypo, xPo)
+                    .DrawString(Stringa, Font, Brushes.Black, xPo, Ypo)
                 End If
             Next VarY
             'Inserisce i valori della scabrezza relativa
@@ -820,12 +819,12 @@ Public Class FrmAbacoMoody
             rectangle.Height = 30
             .DrawString("Tubo Liscio", FontIt, Brushes.Black, rectangle, stringFormat)
             MyPen.Dispose()
-            PenaLinea.Dispose()
-            PenaNera.Dispose()
+            PennaLinea.Dispose()
+            PennaNera.Dispose()
             Font.Dispose()
             FontIt.Dispose()
-            Usegno.Dispose()
-            Uregion.Dispose()
+            ZonaCritica.Dispose()
+            RegioneCritica.Dispose()
             stringFormat.Dispose()
         End With 'end del disegno
 
@@ -1027,7 +1026,7 @@ Public Class FrmAbacoMoody
     Private Sub StampaNotaBene(ByVal e As System.Drawing.Printing.PrintPageEventArgs)
         Dim FontTesto As New Font("Arial", 7)
         Dim FontTitolo As New Font("Arial", 6, FontStyle.Bold)
-        Dim PenaContorno As New Pen(Color.Black, 0.05)
+        Dim PennaContorno As New Pen(Color.Black, 0.05)
 
         Dim TipoDato As New Vb_generali.TipoDatiStampa
 
@@ -1047,8 +1046,8 @@ Public Class FrmAbacoMoody
             .Testo = "Programma Diagramma Moody - Prof. Mario Bianchi - Solo per uso Didattico"
             .Font = FontTesto
             .Coloretesto = Brushes.Black
-            .PennaRettangolo = PenaContorno
-            .PennaTesto = PenaContorno
+            .PennaRettangolo = PennaContorno
+            .PennaTesto = PennaContorno
             .ColoreRettangolo = Brushes.Black
             .ColoraRettangolo = False
             .DisegnaRettangolo = False
@@ -1098,7 +1097,7 @@ Public Class FrmAbacoMoody
     Private Sub StampaValori(ByVal e As System.Drawing.Printing.PrintPageEventArgs)
         Dim FontTesto As New Font("Arial", 7)
         Dim FontTitolo As New Font("Arial", 6, FontStyle.Bold)
-        Dim PenaContorno As New Pen(Color.Black, 0.05)
+        Dim PennaContorno As New Pen(Color.Black, 0.05)
 
         Dim TipoDato As New Vb_generali.TipoDatiStampa
 
@@ -1120,8 +1119,8 @@ Public Class FrmAbacoMoody
             .Testo = "Viscosità cinematica"
             .Font = FontTesto
             .Coloretesto = Brushes.Black
-            .PennaRettangolo = PenaContorno
-            .PennaTesto = PenaContorno
+            .PennaRettangolo = PennaContorno
+            .PennaTesto = PennaContorno
             .ColoreRettangolo = Brushes.Black
             .ColoraRettangolo = False
             .DisegnaRettangolo = False
