@@ -6,12 +6,12 @@ Public Class FormAvvio
     ''' <summary>
     ''' End stops the whole program at once, without raising the usual closing events of open forms.
     ''' </summary>
-    Private Sub cmdesci_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles CmdEsci.Click
+    Private Sub CmdEsci_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles CmdEsci.Click
 
         End
     End Sub
 
-    Private Sub AvvioGestioneSede_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
+    Private Sub FormAvvio_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
         Try
             ' If the version cannot be read, the designer text stays. Str puts a space before
             ' non-negative numbers, so major 1 and minor 9 show as "Versione  n. 1. 9".

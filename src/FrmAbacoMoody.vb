@@ -1130,8 +1130,8 @@ Public Class FrmAbacoMoody
             .AllineamentoF = StringAlignment.Near
             .AllineamentoCor = StringAlignment.Near
             .PosiX = Xint
-            ' The first row sits above the top margin; the second row at 1645 uses a smaller
-            ' offset and sits lower.
+            ' The first row sits above the top margin; the second row (Numero Reynolds) uses a
+            ' smaller offset and sits lower.
             .PosiY = BordoSup - TrasformainCentPollici(6)
             StampaTestoCor(TipoDato, e)
 
