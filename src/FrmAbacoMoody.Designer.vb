@@ -43,7 +43,7 @@ Partial Class FrmAbacoMoody
         Me.TxtVelocitaMedia = New System.Windows.Forms.TextBox()
         Me.CmbFluido = New System.Windows.Forms.ComboBox()
         Me.BtnDisegna = New System.Windows.Forms.Button()
-        Me.CdmCalcola = New System.Windows.Forms.Button()
+        Me.CmdCalcola = New System.Windows.Forms.Button()
         Me.GraficoMoody = New System.Windows.Forms.PictureBox()
         Me.Label11 = New System.Windows.Forms.Label()
         Me.CmbTipoFluido = New System.Windows.Forms.ComboBox()
@@ -257,16 +257,16 @@ Partial Class FrmAbacoMoody
         Me.BtnDisegna.Text = "Disegna"
         Me.BtnDisegna.UseVisualStyleBackColor = False
         '
-        'CdmCalcola
+        'CmdCalcola
         '
-        Me.CdmCalcola.BackColor = System.Drawing.SystemColors.Control
-        Me.CdmCalcola.Location = New System.Drawing.Point(12, 41)
-        Me.CdmCalcola.Margin = New System.Windows.Forms.Padding(3, 2, 3, 2)
-        Me.CdmCalcola.Name = "CdmCalcola"
-        Me.CdmCalcola.Size = New System.Drawing.Size(183, 29)
-        Me.CdmCalcola.TabIndex = 7
-        Me.CdmCalcola.Text = "Calcola"
-        Me.CdmCalcola.UseVisualStyleBackColor = False
+        Me.CmdCalcola.BackColor = System.Drawing.SystemColors.Control
+        Me.CmdCalcola.Location = New System.Drawing.Point(12, 41)
+        Me.CmdCalcola.Margin = New System.Windows.Forms.Padding(3, 2, 3, 2)
+        Me.CmdCalcola.Name = "CmdCalcola"
+        Me.CmdCalcola.Size = New System.Drawing.Size(183, 29)
+        Me.CmdCalcola.TabIndex = 7
+        Me.CmdCalcola.Text = "Calcola"
+        Me.CmdCalcola.UseVisualStyleBackColor = False
         '
         'GraficoMoody
         '
@@ -444,7 +444,7 @@ Partial Class FrmAbacoMoody
         Me.Panel1.Controls.Add(Me.EtiUSVel)
         Me.Panel1.Controls.Add(Me.EtiUMScabAss)
         Me.Panel1.Controls.Add(Me.Label9)
-        Me.Panel1.Controls.Add(Me.CdmCalcola)
+        Me.Panel1.Controls.Add(Me.CmdCalcola)
         Me.Panel1.Controls.Add(Me.EtiProva)
         Me.Panel1.Controls.Add(Me.CmbFluido)
         Me.Panel1.Controls.Add(Me.EtiUmDiam)
@@ -523,7 +523,7 @@ Partial Class FrmAbacoMoody
     Friend WithEvents TxtVelocitaMedia As System.Windows.Forms.TextBox
     Friend WithEvents CmbFluido As System.Windows.Forms.ComboBox
     Friend WithEvents BtnDisegna As System.Windows.Forms.Button
-    Friend WithEvents CdmCalcola As System.Windows.Forms.Button
+    Friend WithEvents CmdCalcola As System.Windows.Forms.Button
     Friend WithEvents GraficoMoody As System.Windows.Forms.PictureBox
     Friend WithEvents Label11 As System.Windows.Forms.Label
     Friend WithEvents CmbTipoFluido As System.Windows.Forms.ComboBox

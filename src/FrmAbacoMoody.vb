@@ -287,7 +287,7 @@ Public Class FrmAbacoMoody
 
     End Sub
 
-    Private Sub Calcola_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CdmCalcola.Click, CmbFluido.SelectedIndexChanged, CmbTipoCondotta.SelectedIndexChanged, TxtScabrezzaAssoluta.TextChanged, txtDiametro.TextChanged, TxtVelocitaMedia.TextChanged, TxtViscositaCinematica.TextChanged
+    Private Sub Calcola_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CmdCalcola.Click, CmbFluido.SelectedIndexChanged, CmbTipoCondotta.SelectedIndexChanged, TxtScabrezzaAssoluta.TextChanged, txtDiametro.TextChanged, TxtVelocitaMedia.TextChanged, TxtViscositaCinematica.TextChanged
         'Gestore dell'evento di calcolo del diagramma
         If sender.focused = False Then Exit Sub
 
