@@ -3,7 +3,7 @@ Public Class TestAbaco
     ''' <summary>
     ''' Cerca un pixel del colore dato attorno al punto (Re, λ) del grafico.
     ''' </summary>
-    Private Function Colore(ByVal Maschera As FrmAbacoMoody, ByVal Re As Single, ByVal Lambda As Single, ByVal Cercato As Color) As Boolean
+    Private Function TrovaColore(ByVal Maschera As FrmAbacoMoody, ByVal Re As Single, ByVal Lambda As Single, ByVal Cercato As Color) As Boolean
         Dim Grafico = Maschera.GraficoMoody
         Using Immagine As New Bitmap(Grafico.Width, Grafico.Height)
             Grafico.DrawToBitmap(Immagine, New Rectangle(0, 0, Grafico.Width, Grafico.Height))
@@ -24,13 +24,13 @@ Public Class TestAbaco
         Using Maschera As FrmAbacoMoody = ApriAbaco()
             Digita(Maschera.TxtVelocitaMedia, "2")
             'Curva della scabrezza relativa 0.05
-            Assert.True(Colore(Maschera, 1000000, FrmAbacoMoody.CalcolaCoefficienteAttrito(1000000, 0.05), Color.Blue))
+            Assert.True(TrovaColore(Maschera, 1000000, FrmAbacoMoody.CalcolaCoefficienteAttrito(1000000, 0.05), Color.Blue))
             'Senza diametro non c'è il punto
-            Assert.False(Colore(Maschera, 6720.4, 0.02, Color.Black))
+            Assert.False(TrovaColore(Maschera, 6720.4, 0.02, Color.Black))
 
             Digita(Maschera.txtDiametro, "50")
-            Assert.True(Colore(Maschera, 6720.4, 0.02, Color.Black))
-            Assert.True(Colore(Maschera, 3000, 0.0344305, Color.Black))
+            Assert.True(TrovaColore(Maschera, 6720.4, 0.02, Color.Black))
+            Assert.True(TrovaColore(Maschera, 3000, 0.0344305, Color.Black))
         End Using
     End Sub
 
